@@ -1,0 +1,1 @@
+Friend Delegate Sub SetTextCallback(ByVal text As String)
