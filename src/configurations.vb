@@ -25,6 +25,33 @@ Partial Public Class configurations
 
     Private WithEvents serial As SerialPort
 
+    Delegate Sub UpdateTextboxDelegate(ByVal myText As String)
+    Dim metodo As String
+    ' The same file that Form1 reads: config.ini beside the executable.
+    Dim arquivocfg As String = Application.StartupPath & "\config.ini"
+    Dim posinicial As Integer = 0
+    Dim casadecimal As Integer = 4
+    Dim tamanho As Integer = 6
+    Dim tara As Decimal = 0
+    Dim sentido As String = "Esq >>> Dir"
+    Dim chardecimal As String = ","
+    Dim unmedida As String = "kg"
+    Dim pasta As String
+    Dim nomearquivo As String
+    ''' <summary>
+    ''' True once Load has applied the saved settings, so that a later change of type re-labels
+    ''' the path.
+    ''' </summary>
+    Dim loaded As Boolean = False
+    ''' <summary>
+    ''' While True the sample in RichTextBox1 follows each reading; placing the number holds it.
+    ''' </summary>
+    Dim pegavalue As Boolean = False
+    ''' <summary>
+    ''' The slice of the sample that atualizapeso last read as the number.
+    ''' </summary>
+    Dim consideraveltamanho As String = ""
+
     Private Sub configurations_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The main window's panel stays disabled while this form is open. It is re-enabled only in
         ' configurations_Closing, and only once the serial port is closed.
@@ -87,6 +114,7 @@ Partial Public Class configurations
         serial.ReadTimeout = 1500
 
         atualizapeso()
+        loaded = True
 
     End Sub
 
@@ -457,5 +485,225 @@ Partial Public Class configurations
         atualizapeso()
     End Sub
 
+    ''' <summary>
+    ''' The weight preview: the same slicing as Form1.atualizapeso, applied to the sample in
+    ''' RichTextBox1, with the character of TextBox3 as marker when ComboBox10 is "Caractere ASCII".
+    ''' The slice is kept in consideraveltamanho and the net weight is shown in TextBox2.
+    ''' </summary>
+    Sub atualizapeso()
+        Try
+            Dim charascii As String = ""
+            If ComboBox10.Text = "Caractere ASCII" Then charascii = TextBox3.Text
+            Dim motor1 As String = RichTextBox1.Text.Replace(",", "").Replace(".", "")
+            If sentido = "Esq <<< Dir" Then motor1 = StrReverse(motor1)
+            If charascii <> "" Then motor1 = motor1.Substring(motor1.IndexOf(charascii)).Trim.Replace(charascii, "")
+            Dim motor3 As String = motor1.Substring(posinicial, tamanho)
+            If sentido = "Esq <<< Dir" Then motor3 = StrReverse(motor3)
+            consideraveltamanho = motor3
+            Dim motor5 As Decimal = Convert.ToDecimal(motor3) - tara
+            Dim motor6 As String = Convert.ToString(motor5)
+            While motor6.Replace("-", "").Length < tamanho
+                If motor5 = 0 Then
+                    motor6 = motor6 & "0"
+                Else
+                    motor6 = "0" & motor6.Replace("-", "")
+                    If motor5 < 0 Then motor6 = "-" & motor6
+                End If
+            End While
+            If motor5 < 0 Then
+                TextBox2.Text = motor6.Insert(casadecimal + 1, chardecimal)
+            Else
+                TextBox2.Text = motor6.Insert(casadecimal, chardecimal)
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Sub fechaserial()
+        serial.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Iniciar: opens this screen's port with the settings on screen, matched as Form1.ligacaptura
+    ''' matches them. The sample then follows the reading.
+    ''' </summary>
+    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
+        Try
+            serial.PortName = ComboBox2.Text
+            serial.BaudRate = Convert.ToInt32(ComboBox3.Text)
+            serial.DataBits = Convert.ToInt32(ComboBox4.Text)
+            serial.Parity = [Enum].Parse(GetType(Parity), ComboBox5.Text)
+            If ComboBox6.Text = "1" Then
+                serial.StopBits = StopBits.One
+            ElseIf ComboBox6.Text = "1,5" Then
+                serial.StopBits = StopBits.OnePointFive
+            ElseIf ComboBox6.Text = "2" Then
+                serial.StopBits = StopBits.Two
+            ElseIf ComboBox6.Text = "None" Then
+                serial.StopBits = StopBits.None
+            End If
+            serial.Handshake = [Enum].Parse(GetType(Handshake), ComboBox7.Text)
+            serial.Open()
+            pegavalue = True
+        Catch ex As Exception
+            MsgBox("Não foi possível abrir a Porta Serial!" & vbNewLine & ex.Message)
+            fechaserial()
+        End Try
+    End Sub
+
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
+        fechaserial()
+    End Sub
+
+    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
+        Button14.Enabled = Not serial.IsOpen
+        Button15.Enabled = serial.IsOpen
+    End Sub
+
+    Private Sub ComboBox11_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox11.SelectedIndexChanged
+        metodo = ComboBox11.Text
+    End Sub
+
+    Private Sub ComboBox10_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox10.SelectedIndexChanged
+        If ComboBox10.Text = "Caractere ASCII" Then
+            Label20.Show()
+            TextBox3.Show()
+            Button16.Show()
+        Else
+            Label20.Hide()
+            TextBox3.Hide()
+            Button16.Hide()
+        End If
+        atualizapeso()
+    End Sub
+
+    Private Sub TextBox7_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox7.TextChanged
+        If pegavalue = True Then RichTextBox1.Text = TextBox7.Text
+    End Sub
+
+    Private Sub RichTextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RichTextBox1.TextChanged
+        atualizapeso()
+    End Sub
+
+    ''' <summary>
+    ''' Places posinicial at the clicked character, counted from the right for "Esq <<< Dir" and
+    ''' after the ASCII marker when there is one, and holds the sample.
+    ''' </summary>
+    Private Sub RichTextBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RichTextBox1.Click
+        pegavalue = False
+        Dim amostra As String = RichTextBox1.Text
+        Dim posicao As Integer = RichTextBox1.SelectionStart
+        If sentido = "Esq <<< Dir" Then
+            amostra = StrReverse(amostra)
+            posicao = amostra.Length - posicao - 1
+        End If
+        If ComboBox10.Text = "Caractere ASCII" And TextBox3.Text <> "" Then
+            Dim marcador As Integer = amostra.IndexOf(TextBox3.Text)
+            If marcador >= 0 And marcador < posicao Then posicao = posicao - marcador - 1
+        End If
+        If posicao >= 0 Then posinicial = posicao
+        Label14.Text = "Posição Início: " & posinicial
+        atualizapeso()
+    End Sub
+
+    Private Sub TextBox4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox4.TextChanged
+        chardecimal = TextBox4.Text
+        atualizapeso()
+    End Sub
+
+    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
+        atualizapeso()
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then pasta = FolderBrowserDialog1.SelectedPath
+        If ComboBox1.Text = "TXT_DINAMICO" Then
+            TextBox1.Text = (pasta & nomearquivo).Replace("\\", "\")
+        Else
+            TextBox1.Text = (pasta & "\" & "Registros_de_Peso" & "\").Replace("\\", "\")
+        End If
+    End Sub
+
+    Private Sub filename_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles filename.TextChanged
+        nomearquivo = "\" & filename.Text & ".txt"
+        If loaded = True AndAlso ComboBox1.Text = "TXT_DINAMICO" Then TextBox1.Text = (pasta & nomearquivo).Replace("\\", "\")
+    End Sub
+
+    ''' <summary>
+    ''' Moves the start of the number the other way from Button6.
+    ''' </summary>
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        pegavalue = False
+        If sentido = "Esq >>> Dir" Then
+            If RichTextBox1.Text = "" Or consideraveltamanho.Length + posinicial < RichTextBox1.Text.Length Then
+                posinicial = posinicial + 1
+            End If
+        ElseIf posinicial > 0 Then
+            posinicial = posinicial - 1
+        End If
+        Label14.Text = "Posição Início: " & posinicial
+        atualizapeso()
+    End Sub
+
+    ''' <summary>
+    ''' Tamanho + and -, Decimal + and -, the switch of sentido, and the current number as tara.
+    ''' </summary>
+    Private Sub ajustes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click, Button9.Click, Button10.Click, Button11.Click, Button12.Click, Button13.Click
+        pegavalue = False
+        If sender Is Button8 Then
+            tamanho = tamanho + 1
+        ElseIf sender Is Button9 And tamanho > 1 Then
+            tamanho = tamanho - 1
+        ElseIf sender Is Button10 And casadecimal < tamanho Then
+            casadecimal = casadecimal + 1
+        ElseIf sender Is Button11 And casadecimal > 0 Then
+            casadecimal = casadecimal - 1
+        ElseIf sender Is Button12 Then
+            If sentido = "Esq >>> Dir" Then sentido = "Esq <<< Dir" Else sentido = "Esq >>> Dir"
+        ElseIf sender Is Button13 And consideraveltamanho <> "" Then
+            tara = Convert.ToDecimal(consideraveltamanho)
+        End If
+        Label15.Text = "Decimal: " & casadecimal
+        Label16.Text = "Tara: " & tara
+        Label18.Text = "Tamanho: " & tamanho
+        Label19.Text = "Sentido: " & sentido
+        atualizapeso()
+    End Sub
+
+    ''' <summary>
+    ''' Writes config.ini, one "key- value" line each, in the order that verificaconfsalvas reads
+    ''' them.
+    ''' </summary>
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Dim charascii As String = ""
+        If ComboBox10.Text = "Caractere ASCII" Then charascii = TextBox3.Text
+        Try
+            File.WriteAllLines(arquivocfg, New String() {"tipo- " & ComboBox1.Text, "caminho- " & TextBox1.Text, "tempofuncao- " & ComboBox8.Text, "tempohistorico- " & ComboBox9.Text, "serialport- " & ComboBox2.Text, "serialspeed- " & ComboBox3.Text, "serialdatabits- " & ComboBox4.Text, "serialparity- " & ComboBox5.Text, "serialstopbits- " & ComboBox6.Text, "serialhandshake- " & ComboBox7.Text, "metodo- " & metodo, "iniciostring- " & ComboBox10.Text, "charascii- " & charascii, "posinicial- " & posinicial, "casadecimal- " & casadecimal, "tamanho- " & tamanho, "sentido- " & sentido, "chardecimal- " & chardecimal, "unmedida- " & TextBox6.Text, "pesominimo- " & TextBox5.Text, "tara- " & tara})
+            MessageBox.Show("As configurações foram salvas!", "Configurações salvas", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Catch ex As Exception
+            MessageBox.Show("Não foi possível salvar as configurações!" & Environment.NewLine & Environment.NewLine & arquivocfg, "Erro ao salvar", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    ' Key filters of the entry fields: a 0 from teclaspermitidas drops the key.
+    Private Sub TextBox4_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles TextBox4.KeyPress
+        If chrdecimal(Asc(e.KeyChar)) = 0 Then e.Handled = True
+    End Sub
+
+    Private Sub TextBox5_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles TextBox5.KeyPress
+        If somentenumerosevirg(Asc(e.KeyChar)) = 0 Then e.Handled = True
+    End Sub
+
+    Private Sub TextBox6_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles TextBox6.KeyPress
+        If somenteletras(Asc(e.KeyChar)) = 0 Then e.Handled = True
+    End Sub
+
+    Private Sub filename_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles filename.KeyPress
+        If chrpermitidos(Asc(e.KeyChar)) = 0 Then e.Handled = True
+    End Sub
+
+    Private Sub ComboBox8_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles ComboBox8.KeyPress, ComboBox9.KeyPress
+        If somentenumeros(Asc(e.KeyChar)) = 0 Then e.Handled = True
+    End Sub
 
 End Class

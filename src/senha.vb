@@ -3,10 +3,10 @@ Imports System.Security.Cryptography
 Imports System.Text
 Public Class senha
 
-    Dim senhabasica As String = "@@ALFA#@"
-    Dim senhaavancada As String = "@@BRAVO#@"
-    Dim senhamaster As String = "@@CHARLIE#@"
-    Dim caminhosenha As String = Application.StartupPath() & "\rkd.dll"
+    Friend senhabasica As String = "@@ALFA#@"
+    Friend senhaavancada As String = "@@BRAVO#@"
+    Friend senhamaster As String = "@@CHARLIE#@"
+    Friend caminhosenha As String = Application.StartupPath() & "\rkd.dll"
 
     Private Sub senha_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         PesoDeBalanca.Form1.TableLayoutPanel1.Enabled = False
