@@ -178,12 +178,13 @@ Public Class Form1
         Try
             If Directory.Exists(diretlogotipo) Then
                 If File.Exists(diretlogotipo & "\logo.png") Then
-                    ' Image.FromFile keeps the file open while the image is in use.
-                    PictureBox1.Image = System.Drawing.Image.FromFile(diretlogotipo & "\logo.png")
+                    ' The file is read through File, whose paths take backslashes on Mono too, and
+                    ' the image is made from the bytes in memory, so the file is not kept open.
+                    PictureBox1.Image = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(diretlogotipo & "\logo.png")))
                 ElseIf File.Exists(diretlogotipo & "\logo.jpg") Then
-                    PictureBox1.Image = System.Drawing.Image.FromFile(diretlogotipo & "\logo.jpg")
+                    PictureBox1.Image = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(diretlogotipo & "\logo.jpg")))
                 ElseIf File.Exists(diretlogotipo & "\logo.gif") Then
-                    PictureBox1.Image = System.Drawing.Image.FromFile(diretlogotipo & "\logo.gif")
+                    PictureBox1.Image = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(diretlogotipo & "\logo.gif")))
                 Else
                 End If
             Else
@@ -530,7 +531,7 @@ Public Class Form1
         If Label6.Text.ToUpper = "AVANCADO" Or Label6.Text.ToUpper = "MASTER" Then
             Dim mensagemfechar As Integer = MessageBox.Show("Deseja encerrar a captura de pesos e fechar o programa?", "Fechar o programa?", MessageBoxButtons.YesNo)
             If mensagemfechar = vbYes Then
-                Process.Start("http://www.weighcapture.example")
+                abrirsite()
                 fechaserial()
             Else
                 e.Cancel = True
@@ -1083,7 +1084,19 @@ Public Class Form1
     End Sub
 
     Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
-        Process.Start("http://www.weighcapture.example")
+        abrirsite()
+    End Sub
+
+    ''' <summary>
+    ''' Opens the program's web address in the browser. Mono on Linux does not hand an address to
+    ''' the browser by itself, so there it is given to xdg-open.
+    ''' </summary>
+    Private Sub abrirsite()
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", "http://www.weighcapture.example")
+        Else
+            Process.Start("http://www.weighcapture.example")
+        End If
     End Sub
 
     Private Sub ListBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles ListBox1.KeyDown

@@ -91,7 +91,7 @@ Partial Class chgsenha
         '
         Me.TextBox1.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
         Me.TextBox1.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.TextBox1.MaxLength = 10
+        Me.TextBox1.MaxLength = 11
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.TabIndex = 1
         Me.TextBox1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -110,7 +110,7 @@ Partial Class chgsenha
         '
         Me.TextBox2.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
         Me.TextBox2.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.TextBox2.MaxLength = 10
+        Me.TextBox2.MaxLength = 11
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.TabIndex = 3
         Me.TextBox2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -129,7 +129,7 @@ Partial Class chgsenha
         '
         Me.TextBox3.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
         Me.TextBox3.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.TextBox3.MaxLength = 10
+        Me.TextBox3.MaxLength = 11
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.TabIndex = 5
         Me.TextBox3.TextAlign = System.Windows.Forms.HorizontalAlignment.Center

@@ -42,13 +42,13 @@ Friend Class Escala
 
     Private Shared Sub Apagar()
         For Each elo In {Porta, Fim}
-            If File.Exists(elo) Then File.Delete(elo)
+            File.Delete(elo)
         Next
     End Sub
 
     Sub Dispose() Implements IDisposable.Dispose
         Parar()
-        socat.Kill()
+        Process.Start("kill", socat.Id.ToString()).WaitForExit()
         socat.WaitForExit()
         Apagar()
     End Sub

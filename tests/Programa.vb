@@ -20,7 +20,7 @@ Friend Class Programa
     Private ReadOnly pronto As New ManualResetEvent(False)
 
     Sub New(Optional config As String = Nothing)
-        Limpar()
+        Limpar(False)
         If config IsNot Nothing Then File.WriteAllText(Path.Combine(Pasta, "config.ini"), config.Replace("|", Environment.NewLine))
         fio = New Thread(AddressOf Rodar)
         fio.SetApartmentState(ApartmentState.STA)
@@ -41,13 +41,17 @@ Friend Class Programa
     ''' <summary>Every form that isn't the program's own is a box or a dialog: record it and answer.</summary>
     Private Sub Responder(sender As Object, e As EventArgs)
         For Each janela As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If janela.GetType().Assembly Is GetType(Form1).Assembly OrElse Not janela.Visible OrElse janela.Tag IsNot Nothing Then Continue For
-            Dim texto = janela.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-            SyncLock Mensagens
-                Mensagens.Add(janela.Text & "|" & If(texto Is Nothing, "", CStr(texto.GetValue(janela))))
-            End SyncLock
-            janela.Tag = "respondida"
-            janela.DialogResult = If(Respostas.Count > 0, Respostas.Dequeue(), DialogResult.OK)
+            Try
+                If janela.IsDisposed OrElse janela.InvokeRequired OrElse janela.GetType().Assembly Is GetType(Form1).Assembly OrElse Not janela.Visible OrElse janela.Tag IsNot Nothing Then Continue For
+                Dim texto = janela.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                SyncLock Mensagens
+                    Mensagens.Add(janela.Text & "|" & If(texto Is Nothing, "", CStr(texto.GetValue(janela))))
+                End SyncLock
+                janela.Tag = "respondida"
+                janela.DialogResult = If(Respostas.Count > 0, Respostas.Dequeue(), DialogResult.OK)
+            Catch ex As Exception
+                ' A form of an ended run, or one closing meanwhile: nothing to answer.
+            End Try
         Next
     End Sub
 
@@ -74,7 +78,11 @@ Friend Class Programa
     Function Esperar(condicao As Func(Of Boolean), Optional ms As Integer = 8000) As Boolean
         Dim fim = DateTime.Now.AddMilliseconds(ms)
         While DateTime.Now < fim
-            If Not fio.IsAlive OrElse Na(condicao) Then Return True
+            Try
+                If Not fio.IsAlive OrElse Na(condicao) Then Return True
+            Catch ex As InvalidOperationException
+                ' The window is closing: its handle is gone while the thread ends.
+            End Try
             Thread.Sleep(100)
         End While
         Return False
@@ -92,11 +100,11 @@ Friend Class Programa
         End Get
     End Property
 
-    Shared Sub Limpar()
+    Shared Sub Limpar(Optional pastas As Boolean = True)
         For Each arquivo In {"config.ini", "rkd.dll"}
             File.Delete(Path.Combine(Pasta, arquivo))
         Next
-        For Each pastinha In {"logo", "cmds"}
+        For Each pastinha In If(pastas, {"logo", "cmds"}, {})
             If Directory.Exists(Path.Combine(Pasta, pastinha)) Then Directory.Delete(Path.Combine(Pasta, pastinha), True)
         Next
     End Sub

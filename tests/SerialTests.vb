@@ -1,0 +1,40 @@
+Imports System.Drawing
+
+''' <summary>The scale read on a serial port: the stand-in scale on a pseudo-terminal.</summary>
+Public Class SerialTests
+    <Fact>
+    Sub LiveWeightAndSerialStatusWithBothReadingMethods()
+        Using escala As New Escala(), p As New Programa(Config())
+            escala.Enviar("P001250")
+            Assert.True(p.Esperar(Function() p.Janela.TextBox1.Text = "0012,00"))
+            Assert.True(p.Esperar(Function() p.Janela.Label18.Text = "Serial OK"))
+            Assert.Equal(Color.Lime, p.Na(Function() p.Janela.Label18.BackColor))
+            escala.Parar()
+            Assert.True(p.Esperar(Function() p.Janela.Label18.Text = "Erro na Serial", 6000))
+            Dim cor = p.Na(Function() p.Janela.Label18.BackColor)
+            Assert.True(p.Esperar(Function() p.Janela.Label18.BackColor <> cor, 3000), "the error label blinks")
+
+            File.WriteAllText(Path.Combine(Programa.Pasta, "config.ini"), Config("metodo- Existing").Replace("|", vbLf))
+            p.Fazer(Sub() Programa.Disparar(p.Janela.Button4, "OnClick", EventArgs.Empty))
+            escala.Enviar("P002250")
+            Assert.True(p.Esperar(Function() p.Janela.TextBox1.Text = "0022,00"))
+        End Using
+    End Sub
+
+    <Fact>
+    Sub PauseKeepsTheWeightThatIniciarShowsAgain()
+        Using escala As New Escala(), p As New Programa(Config())
+            escala.Enviar("P001250")
+            Assert.True(p.Esperar(Function() p.Janela.TextBox1.Text = "0012,00"))
+            escala.Parar()
+            p.Fazer(Sub() p.Janela.Label6.Text = "AVANCADO")
+            p.Respostas.Enqueue(DialogResult.Yes)
+            p.Fazer(Sub() p.Janela.Button5.PerformClick())
+            Assert.Equal("Captura de Pesos - Situação: EM PAUSA", p.Na(Function() p.Janela.Text))
+            Assert.Equal("PARADO", p.Na(Function() p.Janela.TextBox1.Text))
+            p.Fazer(Sub() p.Janela.Button4.PerformClick())
+            Assert.Equal("0012,00", p.Na(Function() p.Janela.TextBox1.Text))
+            Assert.Equal("Captura de Pesos - Situação: CAPTURANDO PESOS", p.Na(Function() p.Janela.Text))
+        End Using
+    End Sub
+End Class
