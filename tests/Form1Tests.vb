@@ -153,6 +153,7 @@ Public Class Form1Tests
             Assert.True(p.Esperar(Function() False, 3000))
             Assert.False(p.Rodando)
         End Using
+        Assert.True(Programa.Depois(Function() File.Exists(registro)))
         Assert.Contains("http://www.weighcapture.example", File.ReadAllText(registro))
     End Sub
 

@@ -88,6 +88,15 @@ Friend Class Programa
         Return False
     End Function
 
+    ''' <summary>Waits for what the program leaves behind once it has ended.</summary>
+    Shared Function Depois(condicao As Func(Of Boolean), Optional ms As Integer = 5000) As Boolean
+        Dim fim = DateTime.Now.AddMilliseconds(ms)
+        While Not condicao() And DateTime.Now < fim
+            Thread.Sleep(100)
+        End While
+        Return condicao()
+    End Function
+
     Function Mensagem(trecho As String) As Boolean
         SyncLock Mensagens
             Return Mensagens.Any(Function(m) m.Contains(trecho))

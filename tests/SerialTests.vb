@@ -38,3 +38,36 @@ Public Class SerialTests
         End Using
     End Sub
 End Class
+
+''' <summary>The configuration screen reading the scale, then the main window using what it saved.</summary>
+Public Class ConfiguracoesSerialTests
+    <Fact>
+    Sub ScreenReadsTheScaleSavesAndTheMainWindowShowsTheSameWeight()
+        Using escala As New Escala(), p As New Programa(Config("posinicial- 3", "tara- 0"))
+            p.Fazer(Sub()
+                        p.Janela.Label6.Text = "MASTER"
+                        p.Janela.Button2.PerformClick()
+                    End Sub)
+            Dim tela = p.Na(Function() CType(p.Telas.configurations, PesoDeBalanca.configurations))
+            escala.Enviar("P001250")
+            p.Fazer(Sub() tela.Button14.PerformClick())
+            Assert.True(p.Esperar(Function() tela.RichTextBox1.Text.StartsWith("P001250")))
+            Assert.True(p.Esperar(Function() tela.Button15.Enabled And Not tela.Button14.Enabled))
+            p.Fazer(Sub()
+                        tela.Button6.PerformClick()
+                        tela.Button6.PerformClick()
+                        tela.Button6.PerformClick()
+                        tela.Button2.PerformClick()
+                    End Sub)
+            Assert.Equal("0012,50", p.Na(Function() tela.TextBox2.Text))
+            p.Fazer(Sub() tela.Close())
+            Assert.True(p.Mensagem("Pare a Porta Serial antes de sair!"))
+            p.Fazer(Sub() tela.Button15.PerformClick())
+            Assert.True(p.Esperar(Function() tela.Button14.Enabled))
+            p.Fazer(Sub() tela.Close())
+            Assert.Contains("posinicial- 0", File.ReadAllLines(Path.Combine(Programa.Pasta, "config.ini")))
+            p.Fazer(Sub() p.Janela.Button4.PerformClick())
+            Assert.True(p.Esperar(Function() p.Janela.TextBox1.Text = "0012,50"))
+        End Using
+    End Sub
+End Class
