@@ -600,11 +600,11 @@ Partial Class Form1
         '
         'ListBox3
         '
+        Me.ListBox3.BackColor = System.Drawing.SystemColors.Window
         Me.ListBox3.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.ListBox3.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ListBox3.Font = New System.Drawing.Font("Lucida Console", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ListBox3.FormattingEnabled = True
-        Me.ListBox3.ItemHeight = 11
         Me.ListBox3.Location = New System.Drawing.Point(176, 3)
         Me.ListBox3.Margin = New System.Windows.Forms.Padding(0, 3, 0, 3)
         Me.ListBox3.Name = "ListBox3"
@@ -613,11 +613,11 @@ Partial Class Form1
         '
         'ListBox2
         '
+        Me.ListBox2.BackColor = System.Drawing.SystemColors.Window
         Me.ListBox2.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.ListBox2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ListBox2.Font = New System.Drawing.Font("Lucida Console", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ListBox2.FormattingEnabled = True
-        Me.ListBox2.ItemHeight = 11
         Me.ListBox2.Location = New System.Drawing.Point(82, 3)
         Me.ListBox2.Margin = New System.Windows.Forms.Padding(0, 3, 0, 3)
         Me.ListBox2.Name = "ListBox2"
@@ -626,11 +626,11 @@ Partial Class Form1
         '
         'ListBox1
         '
+        Me.ListBox1.BackColor = System.Drawing.SystemColors.Window
         Me.ListBox1.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.ListBox1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ListBox1.Font = New System.Drawing.Font("Lucida Console", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ListBox1.FormattingEnabled = True
-        Me.ListBox1.ItemHeight = 11
         Me.ListBox1.Location = New System.Drawing.Point(0, 3)
         Me.ListBox1.Margin = New System.Windows.Forms.Padding(0, 3, 0, 3)
         Me.ListBox1.Name = "ListBox1"
@@ -702,11 +702,11 @@ Partial Class Form1
         '
         'ListBox4
         '
+        Me.ListBox4.BackColor = System.Drawing.SystemColors.Window
         Me.ListBox4.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.ListBox4.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ListBox4.Font = New System.Drawing.Font("Lucida Console", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ListBox4.FormattingEnabled = True
-        Me.ListBox4.ItemHeight = 11
         Me.ListBox4.Location = New System.Drawing.Point(3, 3)
         Me.ListBox4.Name = "ListBox4"
         Me.ListBox4.SelectionMode = System.Windows.Forms.SelectionMode.MultiExtended
