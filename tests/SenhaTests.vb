@@ -20,6 +20,8 @@ Public Class SenhaTests
     <Fact>
     Sub BuiltInPasswordsSetTheUserLevel()
         Using p As New Programa(Config())
+            p.Fazer(Sub() p.Janela.Button1.PerformClick())
+            Assert.True(p.Na(Function() CType(p.Telas.senha, PesoDeBalanca.senha).TextBox1.MaxLength >= "@@CHARLIE#@".Length), "the MASTER password can be typed whole")
             For Each nivel In {({"@@BRAVO#@", "AVANCADO"}), ({"@@CHARLIE#@", "MASTER"}), ({"@@ALFA#@", "BASICO"})}
                 Entrar(p, nivel(0))
                 Assert.Equal(nivel(1), p.Na(Function() p.Janela.Label6.Text))
