@@ -618,7 +618,7 @@ Partial Public Class configurations
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then pasta = FolderBrowserDialog1.SelectedPath
         If ComboBox1.Text = "TXT_DINAMICO" Then
-            TextBox1.Text = (pasta & nomearquivo).Replace("\\", "\")
+            tipotxtdinamico()
         Else
             TextBox1.Text = (pasta & "\" & "Registros_de_Peso" & "\").Replace("\\", "\")
         End If
@@ -626,7 +626,7 @@ Partial Public Class configurations
 
     Private Sub filename_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles filename.TextChanged
         nomearquivo = "\" & filename.Text & ".txt"
-        If loaded = True AndAlso ComboBox1.Text = "TXT_DINAMICO" Then TextBox1.Text = (pasta & nomearquivo).Replace("\\", "\")
+        If loaded = True AndAlso ComboBox1.Text = "TXT_DINAMICO" Then tipotxtdinamico()
     End Sub
 
     ''' <summary>
