@@ -159,10 +159,9 @@ Public Class Form1
             Try
                 If Me.TextBox2.InvokeRequired Then
                     Dim d As New SetTextCallback(AddressOf UpdateTextbox)
-                    Me.Invoke(d, New Object() {Me.Text})
+                    Me.Invoke(d, New Object() {[myText]})
                 Else
-                    serial.NewLine = Chr(13)
-                    Me.TextBox2.Text = serial.ReadLine()
+                    Me.TextBox2.Text = myText
                 End If
                 recebeu = True
             Catch ex As Exception
@@ -775,6 +774,7 @@ Public Class Form1
                 End Try
             ElseIf tipopesagem = "ARQUIVAMENTO" Then
                 timerfuncao.Stop()
+                Dim criado As Boolean = False
                 Try
                     ' Pads the tare with leading zeros to the digit count of the displayed weight,
                     ' then inserts the decimal mark. With weight "0012,00" (6 digits) and tara 50,
@@ -830,7 +830,8 @@ Public Class Form1
                                     End Using
                                 Else
                                     ' When the day file is missing, this tick only creates it and
-                                    ' writes no record. The same applies to missing folders below.
+                                    ' the next tick writes the record. The same applies to missing
+                                    ' folders below.
                                     Try
                                         Dim linhas As New List(Of String)
                                         Using sw As StreamWriter = New StreamWriter(caminho & ano & "\" & mes & "\" & dia & ".txt")
@@ -839,6 +840,7 @@ Public Class Form1
                                                 sw.Close()
                                             Next
                                         End Using
+                                        criado = True
                                     Catch ex As Exception
                                         timerfuncao.Stop()
                                         MessageBox.Show("Não foi possível criar o arquivo referente ao dia de hoje!", "Erro ao criar arquivo", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -848,6 +850,7 @@ Public Class Form1
                             Else
                                 Try
                                     Directory.CreateDirectory(caminho & ano & "\" & mes & "\")
+                                    criado = True
                                 Catch ex As Exception
                                     timerfuncao.Stop()
                                     MessageBox.Show("Não foi possível criar as pastas mensais e diárias dos registros de pesagem" & Environment.NewLine & "Uma sugestão é ir em Configurações e escolher uma pasta que não necessite de privilégios administrativos para criação/modificação/exclusão.", "Erro ao criar pasta", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -859,6 +862,7 @@ Public Class Form1
                                 ' CreateDirectory also creates caminho itself and the year level
                                 ' in one call.
                                 Directory.CreateDirectory(caminho & ano & "\" & mes & "\")
+                                criado = True
                             Catch ex As Exception
                                 timerfuncao.Stop()
                                 MessageBox.Show("Não foi possível criar a pasta de Registros de Pesagem!" & Environment.NewLine & "Uma sugestão é ir em Configurações e escolher uma pasta que não necessite de privilégios administrativos para criação/modificação/exclusão.", "Erro ao criar pasta", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -872,9 +876,9 @@ Public Class Form1
                     MessageBox.Show("Não foi possível ler o diretório de Registros de Pesagem!", "Erro ao ler o diretório", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     desligacaptura()
                 End Try
-                ' The Start above is undone here, so every tick ends with the timer stopped. Each
-                ' rise above pesominimo gives at most one write.
-                timerfuncao.Stop()
+                ' The Start above is undone here unless a folder or the day file was just created,
+                ' so each rise above pesominimo gives at most one write.
+                If criado = False Then timerfuncao.Stop()
             Else
             End If
         End If

@@ -161,10 +161,9 @@ Partial Public Class configurations
             Try
                 If (TextBox7.InvokeRequired) Then
                     Dim d As New SetTextCallback(AddressOf UpdateTextbox)
-                    Me.Invoke(d, New Object() {Me.Text})
+                    Me.Invoke(d, New Object() {myText})
                 Else
-                    serial.NewLine = vbCr
-                    TextBox7.Text = serial.ReadLine()
+                    TextBox7.Text = myText
                 End If
             Catch ex As Exception
             End Try

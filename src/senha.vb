@@ -34,19 +34,19 @@ Public Class senha
     Public Function Decrypt(ByVal encryptedText As String, ByVal key() As Byte, ByVal iv() As Byte) As String
         ' Declare a RijndaelManaged object
         ' Output the decrypted string
-        Dim rm As RijndaelManaged = New RijndaelManaged
-        Dim decryptor As ICryptoTransform = rm.CreateDecryptor(key, iv)
-        Dim encrypted As Byte() = Convert.FromBase64String(encryptedText)
-        Return Encoding.Unicode.GetString(decryptor.TransformFinalBlock(encrypted, 0, encrypted.Length))
+        Using rm As RijndaelManaged = New RijndaelManaged, decryptor As ICryptoTransform = rm.CreateDecryptor(key, iv)
+            Dim encrypted As Byte() = Convert.FromBase64String(encryptedText)
+            Return Encoding.Unicode.GetString(decryptor.TransformFinalBlock(encrypted, 0, encrypted.Length))
+        End Using
     End Function
 
     Public Function Encrypt(ByVal plainText As String, ByVal key() As Byte, ByVal iv() As Byte) As String
         ' Declare a RijndaelManaged object
         ' Output the encrypted string
-        Dim rm As RijndaelManaged = New RijndaelManaged
-        Dim encryptor As ICryptoTransform = rm.CreateEncryptor(key, iv)
-        Dim plain As Byte() = Encoding.Unicode.GetBytes(plainText)
-        Return Convert.ToBase64String(encryptor.TransformFinalBlock(plain, 0, plain.Length))
+        Using rm As RijndaelManaged = New RijndaelManaged, encryptor As ICryptoTransform = rm.CreateEncryptor(key, iv)
+            Dim plain As Byte() = Encoding.Unicode.GetBytes(plainText)
+            Return Convert.ToBase64String(encryptor.TransformFinalBlock(plain, 0, plain.Length))
+        End Using
     End Function
 
     Private Sub verificakey()

@@ -26,14 +26,28 @@ Friend Class Escala
     ''' <summary>The scale sends quadro, ended by CR LF, four times a second until told otherwise.</summary>
     Sub Enviar(quadro As String)
         Parar()
+        Vigiar()
+        envio = New Thread(Sub() Balanca.Balanca.Main(New String() {Fim, quadro}))
+        envio.IsBackground = True
+        envio.Start()
+    End Sub
+
+    ''' <summary>The scale sends quadro, ended by CR LF, once.</summary>
+    Sub EnviarUmaVez(quadro As String)
+        Parar()
+        Vigiar()
+        Dim bytes = Text.Encoding.ASCII.GetBytes(quadro & vbCrLf)
+        Using porta As New FileStream(Fim, FileMode.Open, FileAccess.Write)
+            porta.Write(bytes, 0, bytes.Length)
+        End Using
+    End Sub
+
+    Private Shared Sub Vigiar()
         If vigia Is Nothing Then
             vigia = New Thread(AddressOf Lancador.Lancador.Vigiar)
             vigia.IsBackground = True
             vigia.Start()
         End If
-        envio = New Thread(Sub() Balanca.Balanca.Main(New String() {Fim, quadro}))
-        envio.IsBackground = True
-        envio.Start()
     End Sub
 
     Sub Parar()

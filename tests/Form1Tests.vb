@@ -34,18 +34,14 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Sub ArquivamentoRecordsEachRiseOnceTheDayFileExists()
+    Sub ArquivamentoRecordsEachRiseOnceFromTheFirstOfTheDay()
         Dim config = Exemplo.Config()
         Dim caminho = Valor(config, "caminho")
         Dim dia = Path.Combine(caminho.TrimEnd("\"c), Now.ToString("yyyy"), Now.ToString("MM"), Now.ToString("dd") & ".txt")
         Using p As New Programa(config)
-            ' The first rise creates the folders, the second the day file, the third writes.
-            Dim mes = Path.GetDirectoryName(dia)
-            For Each feito In New Func(Of Boolean)() {Function() Directory.Exists(mes), Function() File.Exists(dia), Function() p.Janela.ListBox2.Items.Count = 1}
-                Pesar(p, "P000000")
-                Pesar(p, "P001250")
-                Assert.True(p.Esperar(feito))
-            Next
+            ' The first rise of the day makes the folders and the day file, then writes.
+            Pesar(p, "P001250")
+            Assert.True(p.Esperar(Function() p.Janela.ListBox2.Items.Count = 1))
             Dim registros = File.ReadAllLines(dia)
             Assert.Single(registros)
             Assert.Matches("^\d\d:\d\d:\d\dP- 0012,00T- 0000,50$", registros(0))

@@ -16,7 +16,7 @@ Public Class SerialTests
 
             File.WriteAllText(Path.Combine(Programa.Pasta, "config.ini"), Config("metodo- Existing").Replace("|", vbLf))
             p.Fazer(Sub() Programa.Disparar(p.Janela.Button4, "OnClick", EventArgs.Empty))
-            escala.Enviar("P002250")
+            escala.EnviarUmaVez("P002250")
             Assert.True(p.Esperar(Function() p.Janela.TextBox1.Text = "0022,00"))
         End Using
     End Sub
@@ -68,6 +68,18 @@ Public Class ConfiguracoesSerialTests
             Assert.Contains("posinicial- 0", File.ReadAllLines(Path.Combine(Programa.Pasta, "config.ini")))
             p.Fazer(Sub() p.Janela.Button4.PerformClick())
             Assert.True(p.Esperar(Function() p.Janela.TextBox1.Text = "0012,50"))
+
+            ' Read as it arrives ("Existing"), a single frame shows in the sample too.
+            escala.Parar()
+            Assert.True(p.Esperar(Function() p.Janela.Label18.Text = "Erro na Serial", 6000))
+            p.Fazer(Sub() p.Janela.Button2.PerformClick())
+            tela = p.Na(Function() CType(p.Telas.configurations, PesoDeBalanca.configurations))
+            p.Fazer(Sub()
+                        tela.ComboBox11.Text = "Existing"
+                        tela.Button14.PerformClick()
+                    End Sub)
+            escala.EnviarUmaVez("P003250")
+            Assert.True(p.Esperar(Function() tela.RichTextBox1.Text.StartsWith("P003250")))
         End Using
     End Sub
 End Class
