@@ -69,8 +69,8 @@ Public Class Form1
         tratadatas()
         MaskedTextBox1.Text = data
 
-        Dim altura As Integer = My.Computer.Screen.Bounds.Height.ToString
-        Dim largura As Integer = My.Computer.Screen.Bounds.Width.ToString
+        Dim altura As Integer = My.Computer.Screen.Bounds.Height
+        Dim largura As Integer = My.Computer.Screen.Bounds.Width
         ' The form takes 60% of the screen width and about 86% of its height. On a 1920x1080
         ' screen that is 1152 x 926.
         Me.Size = New Size(largura - largura / 2.5, altura - altura / 7)
@@ -268,7 +268,7 @@ Public Class Form1
                 ' anopassado is the current year minus tempohistorico. With tempohistorico 3, year
                 ' folders more than three years old are deleted, and the one exactly three years
                 ' back is kept.
-                anopassado = ano - Convert.ToDouble(Convert.ToDecimal(tempohistorico))
+                anopassado = ano - tempohistorico
                 ' Every subfolder of caminho is judged only by the last four characters of its
                 ' path, compared as text. For four-digit years, text order matches number order.
                 ' Matching folders are deleted with all their contents.

@@ -57,8 +57,8 @@ Partial Public Class configurations
         ' configurations_Closing, and only once the serial port is closed.
         Form1.TableLayoutPanel1.Enabled = False
 
-        Dim screenheight As Integer = My.Computer.Screen.Bounds.Height.ToString
-        Dim screenwidth As Integer = My.Computer.Screen.Bounds.Width.ToString
+        Dim screenheight As Integer = My.Computer.Screen.Bounds.Height
+        Dim screenwidth As Integer = My.Computer.Screen.Bounds.Width
         ' The window is 60% of the screen width and about 6/7 of its height. On a 1920x1080 screen
         ' that is 1152 x about 926.
         Me.Size = New System.Drawing.Size(screenwidth - (screenwidth / 2.5), screenheight - (screenheight / 7))

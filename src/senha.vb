@@ -11,8 +11,8 @@ Public Class senha
     Private Sub senha_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         PesoDeBalanca.Form1.TableLayoutPanel1.Enabled = False
 
-        Dim altura As Integer = My.Computer.Screen.Bounds.Height.ToString 'altura da resolução de tela atual
-        Dim largura As Integer = My.Computer.Screen.Bounds.Width.ToString 'largura da resolução de tela atual
+        Dim altura As Integer = My.Computer.Screen.Bounds.Height 'altura da resolução de tela atual
+        Dim largura As Integer = My.Computer.Screen.Bounds.Width 'largura da resolução de tela atual
         Me.Size = New Size(largura - (largura / 1.3), altura - (altura / 1.25))
         Me.Location = New Point((Screen.PrimaryScreen.WorkingArea.Width - Me.Width) / 2, altura / 2.5)
 
