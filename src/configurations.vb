@@ -182,7 +182,6 @@ Partial Public Class configurations
 
                 Try
                     If line.StartsWith("tipo-") Then
-                        Dim tipo As String = ComboBox1.Text
                         Dim s As Integer = line.IndexOf(" ")
                         ComboBox1.Text = line.Substring(s).Trim
                     End If
@@ -223,14 +222,6 @@ Partial Public Class configurations
                     If line.StartsWith("serialport-") Then
                         Dim s As Integer = line.IndexOf(" ")
                         ComboBox2.Text = line.Substring(s).Trim
-                    End If
-                Catch ex As Exception
-                End Try
-
-                Try
-                    If line.StartsWith("serialspeed-") Then
-                        Dim s As Integer = line.IndexOf(" ")
-                        ComboBox3.Text = line.Substring(s).Trim
                     End If
                 Catch ex As Exception
                 End Try
