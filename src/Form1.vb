@@ -625,14 +625,14 @@ Public Class Form1
                 ' For right-to-left frames the whole string is reversed, so posinicial counts from
                 ' the right end. The slice is reversed back before it is converted: "001250P"
                 ' becomes "P052100", and the slice "052100" becomes 1250 again.
-                Dim coisa As String = StrReverse(motor1)
+                Dim motor1reverso As String = StrReverse(motor1)
                 Dim motor2 As String
                 Dim motor3 As String
                 If charascii = "" Then
-                    motor2 = coisa
+                    motor2 = motor1reverso
                 Else
-                    Dim posicao As Integer = coisa.IndexOf(charascii)
-                    Dim resultado1 As String = coisa.Substring(posicao).Trim
+                    Dim posicao As Integer = motor1reverso.IndexOf(charascii)
+                    Dim resultado1 As String = motor1reverso.Substring(posicao).Trim
                     motor2 = resultado1.Replace(charascii, "")
                 End If
                 motor3 = motor2.Substring(posinicial, tamanho)
@@ -819,9 +819,9 @@ Public Class Form1
                                             Dim quantpesos As Integer = ListBox2.Items.Count
                                             Dim somapesos As Decimal = 0
                                             Dim mediapesos As Decimal = 0
-                                            Dim oladd As String
-                                            For Each oladd In ListBox2.Items
-                                                somapesos = somapesos + Convert.ToDecimal(oladd.Replace(".", ","))
+                                            Dim pesolistado As String
+                                            For Each pesolistado In ListBox2.Items
+                                                somapesos = somapesos + Convert.ToDecimal(pesolistado.Replace(".", ","))
                                             Next
                                             mediapesos = somapesos / quantpesos
                                             Label17.Text = "Soma: " & FormatNumber(somapesos, 2) & "     " & "Média: " & FormatNumber(mediapesos, 2)
@@ -1182,8 +1182,8 @@ Public Class Form1
         Try
             ' Both values must parse before a row is added. If either fails, the lists stay as
             ' they are.
-            Dim olalista1 As Decimal = Convert.ToDecimal(TextBox1.Text.Replace(".", ","))
-            Dim olalista2 As Decimal = Convert.ToDecimal(pesominimo)
+            Dim pesoatual As Decimal = Convert.ToDecimal(TextBox1.Text.Replace(".", ","))
+            Dim pesominimum As Decimal = Convert.ToDecimal(pesominimo)
             ListBox1.Items.Add(horas.Text)
             ListBox2.Items.Add(TextBox1.Text)
             ' The tare is added as the raw number from config.ini, without the padding and decimal
@@ -1192,14 +1192,14 @@ Public Class Form1
         Catch ex As Exception
         End Try
         Try
-            Dim pesofinal As Integer = ListBox2.Items.Count
+            Dim quantpesos As Integer = ListBox2.Items.Count
             Dim pesostotal As Decimal = 0
             Dim mediapeso As Decimal = 0
-            Dim oladd As String
-            For Each oladd In ListBox2.Items
-                pesostotal = pesostotal + Convert.ToDecimal(oladd.Replace(".", ","))
+            Dim pesolistado As String
+            For Each pesolistado In ListBox2.Items
+                pesostotal = pesostotal + Convert.ToDecimal(pesolistado.Replace(".", ","))
             Next
-            mediapeso = pesostotal / pesofinal
+            mediapeso = pesostotal / quantpesos
             Label17.Text = "Soma: " & FormatNumber(pesostotal, 2) & "     " & "Média: " & FormatNumber(mediapeso, 2)
         Catch ex As Exception
         End Try

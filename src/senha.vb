@@ -59,25 +59,22 @@ Public Class senha
                     Dim senhakey As Byte() = New Byte(31) {}
                     Dim iv() As Byte = New Byte(15) {}
 
-                    Dim criptx, critext As String
+                    Dim linhadecifrada As String = Decrypt(extra, senhakey, iv)
 
-                    critext = extra
-                    criptx = Decrypt(critext, senhakey, iv)
+                    If linhadecifrada.StartsWith("senhabasica-") Then
 
-                    If criptx.StartsWith("senhabasica-") Then
+                        Dim posicao As Integer = linhadecifrada.IndexOf(" ")
+                        senhabasica = linhadecifrada.Substring(posicao).Trim()
 
-                        Dim quebrainentesimple As Integer = criptx.IndexOf(" ")
-                        senhabasica = criptx.Substring(quebrainentesimple).Trim()
+                    ElseIf linhadecifrada.StartsWith("senhaavancada-") Then
 
-                    ElseIf criptx.StartsWith("senhaavancada-") Then
+                        Dim posicao As Integer = linhadecifrada.IndexOf(" ")
+                        senhaavancada = linhadecifrada.Substring(posicao).Trim()
 
-                        Dim quebrainteint As Integer = criptx.IndexOf(" ")
-                        senhaavancada = criptx.Substring(quebrainteint).Trim()
+                    ElseIf linhadecifrada.StartsWith("senhamaster-") Then
 
-                    ElseIf criptx.StartsWith("senhamaster-") Then
-
-                        Dim quebrainteira As Integer = criptx.IndexOf(" ")
-                        senhamaster = criptx.Substring(quebrainteira).Trim()
+                        Dim posicao As Integer = linhadecifrada.IndexOf(" ")
+                        senhamaster = linhadecifrada.Substring(posicao).Trim()
 
                     Else
 
