@@ -1,7 +1,7 @@
 Imports System.Drawing
 Imports System.Text.RegularExpressions
 
-''' <summary>The main window's jobs, through the program's own start and config.ini.</summary>
+''' <summary>The main window's functions, through the program's own start and config.ini.</summary>
 Public Class Form1Tests
     Private Shared Sub Pesar(p As Programa, quadro As String)
         p.Fazer(Sub() p.Janela.TextBox2.Text = quadro)
